@@ -1,0 +1,46 @@
+Imports System.IO
+Imports System.Net
+Imports System.Reflection
+Imports System.Threading
+
+Public Class AutoUpdate
+    Public Function AutoUpdateStart(ByRef CommandLine As String) As Boolean
+        Dim UpdateMarker As String = "&**#@!"
+        Dim VersionFile As String = "versione.txt"
+        Dim LoadAdress As String = System.Reflection.Assembly.GetEntryAssembly.GetName.Name
+        Dim RealVersionFile As String = "ftp://203.0.113.10/"
+        Dim FileAutoupdateUrl As String = RealVersionFile & LoadAdress & "/"
+        CommandLine = Replace(Command(), UpdateMarker, "")
+        If InStr(Command(), UpdateMarker) > 0 Then
+            Try
+                File.Delete(Application.StartupPath & "\AutoUpdate.exe")
+            Catch fEx As Exception
+            End Try
+            Return False
+        End If
+        AutoUpdateStart = False
+        Try
+            Dim request As New WebClient
+            request.Credentials = New NetworkCredential("<ftp-user>", "<ftp-password>")
+            Dim reader As New StreamReader(request.OpenRead(FileAutoupdateUrl & VersionFile))
+            Dim VersionText As String = reader.ReadToEnd
+            reader.Close()
+            If VersionText <> "" Then
+                Dim nf As [String]() = Split(VersionText, "|")
+                Dim RemoteVersion As Version = Nothing
+                If Version.TryParse(Trim(nf(0)), RemoteVersion) AndAlso RemoteVersion > New Version(Application.ProductVersion) Then
+                    Dim secondCommand = Application.ExecutablePath & "|" & FileAutoupdateUrl & "|" & "CyveVex.exe" & "|" & Command()
+                    request.DownloadFile(FileAutoupdateUrl & "AutoUpdate.exe", Application.StartupPath & "\AutoUpdate.exe")
+                    Thread.Sleep(2000)
+                    Process.Start(Application.StartupPath & "\AutoUpdate.exe", secondCommand)
+                    AutoUpdateStart = True
+                End If
+            End If
+        Catch ex As Exception
+            AutoUpdateStart = True
+            MsgBox("There was a problem runing the Auto Update." & vbCr & _
+                   "Please Contact [contact info]" & vbCr & _
+                   ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Function
+End Class
