@@ -592,4 +592,83 @@ fine:
 
     End Sub
 
+    ''' <summary>
+    ''' This builds the 19 status rows 0 to 18 that Carica_Tab_Stato fills. Only the rows that the
+    ''' labels name get a name.
+    ''' </summary>
+    Private Sub Tabella_Stato()
+
+        DataGridViewX2.Rows.Clear()
+        Dim j As Integer = 0
+
+        For j = 0 To 18 Step 1
+            Dim nuovaRiga As New DataGridViewRow()
+            DataGridViewX2.Rows.Add(nuovaRiga)
+            DataGridViewX2.Rows(j).Cells(0).Value = j
+        Next
+
+        DataGridViewX2.Rows(9).Cells(1).Value = "Allarmi"
+        DataGridViewX2.Rows(12).Cells(1).Value = "Temp. sonda ricircolo"
+        DataGridViewX2.Rows(15).Cells(1).Value = "Avanzamento ciclo"
+        DataGridViewX2.Rows(18).Cells(1).Value = "Ultimo Ciclo"
+
+    End Sub
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Tabella_Stato()
+        Tabella_Parametri()
+        Tabella_Fabbrica()
+        Tabella_ctrl()
+        Label24.Text = My.Settings.indirizzo
+        Timer1.Enabled = True
+    End Sub
+
+    ' Ogni lettura che ferma Timer1 (porta non aperta, device che non risponde) chiude il giro.
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        Carica_Tab_Stato()
+        If Not Timer1.Enabled Then Exit Sub
+        Carica_Tab_Parametri()
+        If Not Timer1.Enabled Then Exit Sub
+        Carica_Tab_Fabbrica()
+    End Sub
+
+    ''' <summary>
+    ''' The Modbus RTU request: slave, function, start and count high byte first, then the CRC-16
+    ''' (polynomial A001, initial FFFF) low byte first.
+    ''' </summary>
+    Public Shared Function ReadHolingRegisters(ByVal slaveAddress As Byte, ByVal functionCode As Byte, ByVal startAddress As UShort, ByVal registerCount As UShort) As Byte()
+        Dim frame As Byte() = {slaveAddress, functionCode, CByte(startAddress >> 8), CByte(startAddress And &HFF), CByte(registerCount >> 8), CByte(registerCount And &HFF), 0, 0}
+        Dim crc As Integer = &HFFFF
+        For i = 0 To 5
+            crc = crc Xor frame(i)
+            For bit = 1 To 8
+                If (crc And 1) = 1 Then
+                    crc = (crc >> 1) Xor &HA001
+                Else
+                    crc = crc >> 1
+                End If
+            Next
+        Next
+        frame(6) = CByte(crc And &HFF)
+        frame(7) = CByte(crc >> 8)
+        Return frame
+    End Function
+
+    ' I byte di una trama come testo esadecimale, per le caselle dei messaggi.
+    Public Shared Function DisplayValue(ByVal values As Byte()) As String
+        Return String.Join(" ", values.Select(Function(b) b.ToString("X2")))
+    End Function
+
+    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click
+        impostazioni.Show()
+    End Sub
+
+    Private Sub ButtonX2_Click(sender As Object, e As EventArgs) Handles ButtonX2.Click
+        Parametri.Show()
+    End Sub
+
+    Private Sub ButtonX3_Click(sender As Object, e As EventArgs) Handles ButtonX3.Click
+        Trend.Show()
+    End Sub
+
 End Class
