@@ -8,7 +8,7 @@ Public Class AutoUpdate
         Dim UpdateMarker As String = "&**#@!"
         Dim VersionFile As String = "versione.txt"
         Dim LoadAdress As String = System.Reflection.Assembly.GetEntryAssembly.GetName.Name
-        Dim RealVersionFile As String = "ftp://203.0.113.10/"
+        Dim RealVersionFile As String = My.Settings.server_aggiornamenti
         Dim FileAutoupdateUrl As String = RealVersionFile & LoadAdress & "/"
         CommandLine = Replace(Command(), UpdateMarker, "")
         If InStr(Command(), UpdateMarker) > 0 Then
