@@ -6,6 +6,8 @@ set -eu
 cd "$(dirname "$0")"
 dotnet build src/CyveVex.vbproj -nologo -v q >/dev/null
 REGISTRI=$PWD/stubs/Device/registri.txt
+# A fixed path, so that the port saved in impostazioni serves the next start too.
+LINEA=/tmp/cyvevex
 . stubs/standins.sh
 echo "Porta seriale da scrivere in impostazioni: $PORTA"
 run=()

@@ -9,7 +9,8 @@ mkdir -p build
 dotnet build stubs/Device/Device.vbproj -nologo -v q -o build/device >/dev/null
 gcc -shared -fPIC -O2 -o build/ptyshim.so stubs/Device/ptyshim.c -ldl
 SHIM=$PWD/build/ptyshim.so
-LINEA=$(mktemp -d /tmp/cyvevex.XXXX)
+LINEA=${LINEA:-$(mktemp -d /tmp/cyvevex.XXXX)}
+mkdir -p "$LINEA"
 PORTA=$LINEA/ttyCyveVex
 socat pty,raw,echo=0,link="$LINEA/device" pty,raw,echo=0,link="$PORTA" &
 STANDIN_PIDS=$!

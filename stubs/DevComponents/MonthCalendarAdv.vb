@@ -31,6 +31,8 @@ Namespace DevComponents.Editors.DateTimeAdv
 
         Public Sub New()
             MaxSelectionCount = 1
+            ' Mono's MonthCalendar lays out its days only when its font changes.
+            Font = New Font(Font.FontFamily, 8)
         End Sub
 
         ''' <summary>The selected day, without its time of day.</summary>
