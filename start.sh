@@ -4,7 +4,7 @@
 # Type the printed port path in impostazioni; under xvfb-run when there is no display.
 set -eu
 cd "$(dirname "$0")"
-dotnet build src/CyveVex.vbproj -nologo -v q >/dev/null
+dotnet build src/CyveVex.vbproj -nologo -v q
 REGISTRI=$PWD/stubs/Device/registri.txt
 # A fixed path, so that the port saved in impostazioni serves the next start too.
 LINEA=/tmp/cyvevex

@@ -3,7 +3,7 @@
 # that the tests write, and runs the xunit tests under Mono in Xvfb.
 set -eu
 cd "$(dirname "$0")/.."
-dotnet build tests/CyveVex.Tests/CyveVex.Tests.vbproj -nologo -v q >/dev/null
+dotnet build tests/CyveVex.Tests/CyveVex.Tests.vbproj -nologo -v q
 REGISTRI=$(mktemp /tmp/registri.XXXX)
 . stubs/standins.sh
 export CYVEVEX_PORTA=$PORTA CYVEVEX_REGISTRI=$REGISTRI LANG=it_IT.UTF-8 MONO_IOMAP=all
