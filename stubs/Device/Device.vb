@@ -48,6 +48,13 @@ Module Device
 
     Sub Main(args As String())
         Dim indirizzo As Byte = If(args.Length > 2, CByte(args(2)), CByte(5))
+        ' One answer in advance, so that the JIT does not slow the first real one past the
+        ' program's 100 ms wait.
+        Dim prova As Byte() = {indirizzo, 3, 0, 0, 0, 1, 0, 0}
+        Dim crcProva = Crc16(prova, 6)
+        prova(6) = CByte(crcProva And &HFF)
+        prova(7) = CByte(crcProva >> 8)
+        Rispondi(prova, indirizzo, args(1))
         Using linea As New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
             Dim ricevuti As New List(Of Byte)
             Dim buffer(255) As Byte
