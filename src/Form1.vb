@@ -435,10 +435,6 @@ fine:
             Dim cicli2 As Integer = 0
             Dim appoggio As String
 
-            Dim appoggio1 As String
-            Dim appoggio2 As String
-            Dim appoggio3 As String
-
             For Each value As UShort In results
                 Me.txtResult.Text += String.Format("{0}/", value)
 
@@ -449,21 +445,7 @@ fine:
                     ' the antilegionella time and the seven ON/OFF pairs. Each is shown as two
                     ' 2-digit fields separated by a colon.
                     If cicli = "0" Or cicli = "12" Or cicli = "16" Or cicli = "18" Or cicli = "20" Or cicli = "22" Or cicli = "24" Or cicli = "26" Or cicli = "28" Or cicli = "30" Or cicli = "32" Or cicli = "34" Or cicli = "36" Or cicli = "38" Or cicli = "40" Or cicli = "42" Then
-                        ' appoggio2, after the colon, comes from the last 8 characters of
-                        ' bitizzo's result. appoggio3, before the colon, comes from the 8
-                        ' characters ending 9 from the right. One-digit results get a leading
-                        ' zero, so 8 and 5 give "08:05".
-                        appoggio1 = bitizzo(CInt(appoggio))
-                        appoggio2 = BinToInt(Microsoft.VisualBasic.Right(appoggio1, 8))
-                        If Len(appoggio2) = 1 Then
-                            appoggio2 = "0" & appoggio2
-                        End If
-                        appoggio3 = BinToInt(Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Right(appoggio1, 17), 8))
-
-                        If Len(appoggio3) = 1 Then
-                            appoggio3 = "0" & appoggio3
-                        End If
-                        DataGridViewX1.Rows(cicli2).Cells(2).Value = (appoggio3 & ":" & appoggio2)
+                        DataGridViewX1.Rows(cicli2).Cells(2).Value = Due_Campi(CInt(appoggio), ":")
 
                     Else
                         ' cicli 44 is row 22, stored in tenths, so 25 shows as 2.5.

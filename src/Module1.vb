@@ -72,4 +72,23 @@ Module Module1
         Double.TryParse(Replace(Replace(doublestring, ".", sep), ",", sep), Value)
         Return Value
     End Function
+
+    ''' <summary>
+    ''' A word that packs two fields in its high and low byte (HH:MM, or a day and month), shown as
+    ''' two 2-digit fields joined by separatore: the field after it comes from the last 8
+    ''' characters of bitizzo's result, the one before it from the 8 characters ending 9 from the
+    ''' right. One-digit results get a leading zero, so 8 and 5 give "08:05".
+    ''' </summary>
+    Public Function Due_Campi(ByVal valore As Integer, ByVal separatore As String) As String
+        Dim appoggio1 As String = bitizzo(valore)
+        Dim appoggio2 As String = BinToInt(Microsoft.VisualBasic.Right(appoggio1, 8))
+        If Len(appoggio2) = 1 Then
+            appoggio2 = "0" & appoggio2
+        End If
+        Dim appoggio3 As String = BinToInt(Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Right(appoggio1, 17), 8))
+        If Len(appoggio3) = 1 Then
+            appoggio3 = "0" & appoggio3
+        End If
+        Return appoggio3 & separatore & appoggio2
+    End Function
 End Module

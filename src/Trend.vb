@@ -5,23 +5,6 @@ Public Class Trend
     Private serialPort As SerialPort
 
     ''' <summary>
-    ''' A word that packs two fields in its high and low byte, shown as two 2-digit fields joined by
-    ''' separatore, as Carica_Tab_Parametri shows its HH:MM words: day/month or hour:minute.
-    ''' </summary>
-    Private Function Due_Campi(ByVal valore As UShort, ByVal separatore As String) As String
-        Dim appoggio1 As String = bitizzo(valore)
-        Dim appoggio2 As String = BinToInt(Microsoft.VisualBasic.Right(appoggio1, 8))
-        If Len(appoggio2) = 1 Then
-            appoggio2 = "0" & appoggio2
-        End If
-        Dim appoggio3 As String = BinToInt(Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Right(appoggio1, 17), 8))
-        If Len(appoggio3) = 1 Then
-            appoggio3 = "0" & appoggio3
-        End If
-        Return appoggio3 & separatore & appoggio2
-    End Function
-
-    ''' <summary>
     ''' Reads the controller's 52 cycle slots, one read a slot at holding register 4000 + 20 j, into
     ''' Module1's arrays, and lists the slots that hold a trend. A port that does not open or a
     ''' device that does not answer ends the read as in Form1: the message, then impostazioni.
