@@ -405,10 +405,9 @@ fine:
         Dim slaveAddress As Byte = My.Settings.indirizzo
         Dim functionCode As Byte = 3
         Dim startAddress As UShort = 1000
-        ' 52 registers starting at 1000 give 26 kept words for rows 0 to 25. Row 26 of the 27-row
-        ' table is not filled by this read. The reply is 3 + 104 + 2 = 109 bytes, about 57 ms at
-        ' 19200 baud.
-        Dim registerCount As UShort = 26 * 2
+        ' 53 registers starting at 1000 give 27 kept words for rows 0 to 26. The reply is
+        ' 3 + 106 + 2 = 111 bytes, about 58 ms at 19200 baud.
+        Dim registerCount As UShort = 26 * 2 + 1
 
 
         Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)

@@ -6,7 +6,7 @@ Public Class ModbusTest
     Private Shared Function Campione() As Dictionary(Of Integer, Integer)
         Return New Dictionary(Of Integer, Integer) From {
             {18, 0}, {20, 3}, {22, 605}, {24, 452}, {28, 1}, {30, 40}, {32, 1}, {34, 75}, {36, 12},
-            {1000, 14 * 256 + 35}, {1002, 3}, {1012, 2 * 256 + 30}, {1016, 6 * 256}, {1018, 22 * 256 + 5}, {1042, 23 * 256 + 59}, {1044, 25},
+            {1000, 14 * 256 + 35}, {1002, 3}, {1012, 2 * 256 + 30}, {1016, 6 * 256}, {1018, 22 * 256 + 5}, {1042, 23 * 256 + 59}, {1044, 25}, {1052, 45},
             {2002, 150}, {2014, 1000}}
     End Function
 
@@ -35,6 +35,8 @@ Public Class ModbusTest
         Assert.Equal("23:59", f.DataGridViewX1.Rows(21).Cells(2).Value)
         Assert.Equal(2.5, f.DataGridViewX1.Rows(22).Cells(2).Value)
         Assert.Equal("3", f.DataGridViewX1.Rows(1).Cells(2).Value.ToString().Trim())
+        ' Row 26, the last, is register 1052, not the reply's CRC.
+        Assert.Equal("45", f.DataGridViewX1.Rows(26).Cells(2).Value.ToString().Trim())
 
         Assert.Equal(1.5, f.DataGridViewX3.Rows(1).Cells(2).Value)
         Assert.Equal(10.0, f.DataGridViewX3.Rows(7).Cells(2).Value)
@@ -43,6 +45,7 @@ Public Class ModbusTest
         ' Parametri mirrors the three tables while it is visible.
         Assert.Equal("REGOLAZIONE", Finestre.Parametri.StatoDgv.Rows(10).Cells(2).Value)
         Assert.Equal("14:35", Finestre.Parametri.ParametriDgv.Rows(0).Cells(2).Value)
+        Assert.Equal("45", Finestre.Parametri.ParametriDgv.Rows(26).Cells(2).Value.ToString().Trim())
         Assert.Equal(1.5, Finestre.Parametri.FabbricaDgv.Rows(1).Cells(2).Value)
         Assert.Equal(f.DataGridViewX1.Rows.Count, Finestre.Parametri.ParametriDgv.Rows.Count)
 
