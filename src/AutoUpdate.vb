@@ -20,22 +20,24 @@ Public Class AutoUpdate
         End If
         AutoUpdateStart = False
         Try
-            Dim request As New WebClient
-            request.Credentials = New NetworkCredential("<ftp-user>", "<ftp-password>")
-            Dim reader As New StreamReader(request.OpenRead(FileAutoupdateUrl & VersionFile))
-            Dim VersionText As String = reader.ReadToEnd
-            reader.Close()
-            If VersionText <> "" Then
-                Dim nf As [String]() = Split(VersionText, "|")
-                Dim RemoteVersion As Version = Nothing
-                If Version.TryParse(Trim(nf(0)), RemoteVersion) AndAlso RemoteVersion > New Version(Application.ProductVersion) Then
-                    Dim secondCommand = Application.ExecutablePath & "|" & FileAutoupdateUrl & "|" & "CyveVex.exe" & "|" & Command()
-                    request.DownloadFile(FileAutoupdateUrl & "AutoUpdate.exe", Application.StartupPath & "\AutoUpdate.exe")
-                    Thread.Sleep(2000)
-                    Process.Start(Application.StartupPath & "\AutoUpdate.exe", secondCommand)
-                    AutoUpdateStart = True
+            Using request As New WebClient
+                request.Credentials = New NetworkCredential("<ftp-user>", "<ftp-password>")
+                Dim VersionText As String
+                Using reader As New StreamReader(request.OpenRead(FileAutoupdateUrl & VersionFile))
+                    VersionText = reader.ReadToEnd
+                End Using
+                If VersionText <> "" Then
+                    Dim nf As [String]() = Split(VersionText, "|")
+                    Dim RemoteVersion As Version = Nothing
+                    If Version.TryParse(Trim(nf(0)), RemoteVersion) AndAlso RemoteVersion > New Version(Application.ProductVersion) Then
+                        Dim secondCommand = Application.ExecutablePath & "|" & FileAutoupdateUrl & "|" & "CyveVex.exe" & "|" & Command()
+                        request.DownloadFile(FileAutoupdateUrl & "AutoUpdate.exe", Application.StartupPath & "\AutoUpdate.exe")
+                        Thread.Sleep(2000)
+                        Process.Start(Application.StartupPath & "\AutoUpdate.exe", secondCommand)
+                        AutoUpdateStart = True
+                    End If
                 End If
-            End If
+            End Using
         Catch ex As Exception
             AutoUpdateStart = True
             MsgBox("There was a problem runing the Auto Update." & vbCr & _

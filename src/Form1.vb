@@ -163,229 +163,231 @@ Partial Public Class Form1
             Me.Hide()
             GoTo fine
         End Try
+        Try
 
-        Dim slaveAddress As Byte = My.Settings.indirizzo
-        Dim functionCode As Byte = 3
-        Dim startAddress As UShort = 0
-        ' This reads 37 registers starting at 0. The even words 0, 2, ..., 36 give 19 values for
-        ' status rows 0 to 18, and rows 17 and 18 are used below.
-        Dim registerCount As UShort = 17 * 2 + 3
-
-
-        Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
-        Me.txtSendMsg.Text = DisplayValue(data)
-        serialPort.Write(data, 0, data.Length)
-
-        ' A fixed wait stands in for a read timeout. At 19200 baud, 8N1 takes 10 bits a byte,
-        ' about 1920 bytes/s. The 37-register reply is 3 + 74 + 2 = 79 bytes, roughly 41 ms.
-        System.Threading.Thread.Sleep(100)
-
-        ' A Modbus read reply puts 5 bytes around the data: address, function code and byte count
-        ' before it, and 2 CRC bytes after it. More than 5 pending bytes means some data arrived.
-        ' Whatever came in during the 100 ms wait is all that gets read.
-        If (serialPort.BytesToRead > 5) Then
-            ' A VB array bound is the last index, so this array is one byte longer than
-            ' BytesToRead.
-            Dim buffer As Byte() = New Byte(serialPort.BytesToRead) {}
-            serialPort.Read(buffer, 0, buffer.Length)
-            Me.txtReceiMsg.Text = DisplayValue(buffer)
-
-            ' This drops the 3 header bytes. With the bound set to buffer.Length - 5, the copy
-            ' runs from index 3 to the last byte of buffer.
-            Dim dataBuffer As Byte() = New Byte(buffer.Length - 5) {}
-            Array.Copy(buffer, 3, dataBuffer, 0, dataBuffer.Length)
-
-            Dim results As UShort() = DataType.Word.ToArray(dataBuffer)
-
-            Me.txtResult.Text = String.Empty
-
-            Dim cicli As Integer = 0
-            Dim cicli2 As Integer = 0
-            Dim appoggio As String
-
-            For Each value As UShort In results
-                Me.txtResult.Text += String.Format("{0}/", value)
-
-                ' Only every second word is used. Odd-indexed words are skipped and cicli2 counts
-                ' the kept ones, so row n shows the word at offset 2n.
-                If cicli Mod 2 = 0 Then
-
-                    appoggio = String.Format("{0}" & vbCrLf, value)
-
-                    Select Case cicli2
-
-                        Case 10
-                            ' Row 10 is the operating mode and is mirrored in Label1. The string
-                            ' cases are compared as numbers. Any value not listed shows ERROR.
-                            Select Case value
-
-                                Case "0"
-                                    Label1.Text = "POWER ON"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "POWER ON"
-                                Case "2"
-                                    Label1.Text = "OFF"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "OFF"
-                                Case "3"
-                                    Label1.Text = "REGOLAZIONE"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "REGOLAZIONE"
-                                Case "4"
-                                    Label1.Text = "ANTILEGIONELLA"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "ANTILEGIONELLA"
-                                Case "5"
-                                    Label1.Text = "MANUALE"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "MANUALE"
-                                Case "6"
-                                    Label1.Text = "PROG. UTENTE"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. UTENTE"
-                                Case "7"
-                                    Label1.Text = "PROG. TECNICO"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. TECNICO"
-                                Case "8"
-                                Case "9"
-                                    Label1.Text = "PROG. PID"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. PID"
-                                Case "10"
-                                    Label1.Text = "PROG. RESET"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. RESET"
-                                Case Else
-                                    Label1.Text = "ERROR"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "ERROR"
-
-                            End Select
-
-                        Case 9
-
-                            ' Row 9 is the alarm word. Only 1, 64 and 65 write to Label5 or
-                            ' Label3. The temperature lines after the loop check for exactly these
-                            ' texts, so this decode must run first. Codes not listed show as the
-                            ' raw number.
-                            Select Case value
-
-                                Case "1"
-                                    Label5.Text = "AL1"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL1"
-                                Case "2"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALot"
-                                Case "4"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALbt"
-                                Case "8"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALd"
-                                Case "64"
-                                    Label3.Text = "AL2"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL2"
-                                Case "65"
-                                    Label3.Text = "AL1+AL2"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL1+AL2"
-                                Case "96"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL2"
-                                Case "0"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "NESSUNO"
-                                Case "32"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "Al2"
-                                Case "33"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "Al1"
-                                Case Else
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = value
-
-                            End Select
+            Dim slaveAddress As Byte = My.Settings.indirizzo
+            Dim functionCode As Byte = 3
+            Dim startAddress As UShort = 0
+            ' This reads 37 registers starting at 0. The even words 0, 2, ..., 36 give 19 values for
+            ' status rows 0 to 18, and rows 17 and 18 are used below.
+            Dim registerCount As UShort = 17 * 2 + 3
 
 
-                        ' Rows 11 to 13 arrive in tenths, so 605 shows as 60.5.
-                        Case 11, 12, 13
-                            DataGridViewX2.Rows(cicli2).Cells(2).Value = (value / 10)
-                        ' Rows 14 and 16 are 0/1 flags. Any other value shows raw.
-                        Case 14
-                            Select Case value
-                                Case "0"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "DISATTIVO"
-                                Case "1"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "ATTIVO"
-                                Case Else
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = value
+            Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
+            Me.txtSendMsg.Text = DisplayValue(data)
+            serialPort.Write(data, 0, data.Length)
 
-                            End Select
-                        Case 16
-                            Select Case value
+            ' A fixed wait stands in for a read timeout. At 19200 baud, 8N1 takes 10 bits a byte,
+            ' about 1920 bytes/s. The 37-register reply is 3 + 74 + 2 = 79 bytes, roughly 41 ms.
+            System.Threading.Thread.Sleep(100)
 
-                                Case "0"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "OFF"
-                                Case "1"
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = "ON"
-                                Case Else
-                                    DataGridViewX2.Rows(cicli2).Cells(2).Value = value
+            ' A Modbus read reply puts 5 bytes around the data: address, function code and byte count
+            ' before it, and 2 CRC bytes after it. More than 5 pending bytes means some data arrived.
+            ' Whatever came in during the 100 ms wait is all that gets read.
+            If (serialPort.BytesToRead > 5) Then
+                ' A VB array bound is the last index, so this array is one byte longer than
+                ' BytesToRead.
+                Dim buffer As Byte() = New Byte(serialPort.BytesToRead) {}
+                serialPort.Read(buffer, 0, buffer.Length)
+                Me.txtReceiMsg.Text = DisplayValue(buffer)
 
-                            End Select
-                        Case Else
-                            DataGridViewX2.Rows(cicli2).Cells(2).Value = value
-                    End Select
+                ' This drops the 3 header bytes. With the bound set to buffer.Length - 5, the copy
+                ' runs from index 3 to the last byte of buffer.
+                Dim dataBuffer As Byte() = New Byte(buffer.Length - 5) {}
+                Array.Copy(buffer, 3, dataBuffer, 0, dataBuffer.Length)
 
-                    cicli2 = cicli2 + 1
+                Dim results As UShort() = DataType.Word.ToArray(dataBuffer)
 
-                End If
-                cicli = cicli + 1
-            Next
+                Me.txtResult.Text = String.Empty
+
+                Dim cicli As Integer = 0
+                Dim cicli2 As Integer = 0
+                Dim appoggio As String
+
+                For Each value As UShort In results
+                    Me.txtResult.Text += String.Format("{0}/", value)
+
+                    ' Only every second word is used. Odd-indexed words are skipped and cicli2 counts
+                    ' the kept ones, so row n shows the word at offset 2n.
+                    If cicli Mod 2 = 0 Then
+
+                        appoggio = String.Format("{0}" & vbCrLf, value)
+
+                        Select Case cicli2
+
+                            Case 10
+                                ' Row 10 is the operating mode and is mirrored in Label1. The string
+                                ' cases are compared as numbers. Any value not listed shows ERROR.
+                                Select Case value
+
+                                    Case "0"
+                                        Label1.Text = "POWER ON"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "POWER ON"
+                                    Case "2"
+                                        Label1.Text = "OFF"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "OFF"
+                                    Case "3"
+                                        Label1.Text = "REGOLAZIONE"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "REGOLAZIONE"
+                                    Case "4"
+                                        Label1.Text = "ANTILEGIONELLA"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "ANTILEGIONELLA"
+                                    Case "5"
+                                        Label1.Text = "MANUALE"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "MANUALE"
+                                    Case "6"
+                                        Label1.Text = "PROG. UTENTE"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. UTENTE"
+                                    Case "7"
+                                        Label1.Text = "PROG. TECNICO"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. TECNICO"
+                                    Case "8", "9"
+                                        Label1.Text = "PROG. PID"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. PID"
+                                    Case "10"
+                                        Label1.Text = "PROG. RESET"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. RESET"
+                                    Case Else
+                                        Label1.Text = "ERROR"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "ERROR"
+
+                                End Select
+
+                            Case 9
+
+                                ' Row 9 is the alarm word. Only 1, 64 and 65 write to Label5 or
+                                ' Label3. The temperature lines after the loop check for exactly these
+                                ' texts, so this decode must run first. Codes not listed show as the
+                                ' raw number.
+                                Select Case value
+
+                                    Case "1"
+                                        Label5.Text = "AL1"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL1"
+                                    Case "2"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALot"
+                                    Case "4"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALbt"
+                                    Case "8"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALd"
+                                    Case "64"
+                                        Label3.Text = "AL2"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL2"
+                                    Case "65"
+                                        Label3.Text = "AL1+AL2"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL1+AL2"
+                                    Case "96"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL2"
+                                    Case "0"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "NESSUNO"
+                                    Case "32"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "Al2"
+                                    Case "33"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "Al1"
+                                    Case Else
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = value
+
+                                End Select
 
 
+                            ' Rows 11 to 13 arrive in tenths, so 605 shows as 60.5.
+                            Case 11, 12, 13
+                                DataGridViewX2.Rows(cicli2).Cells(2).Value = (value / 10)
+                            ' Rows 14 and 16 are 0/1 flags. Any other value shows raw.
+                            Case 14
+                                Select Case value
+                                    Case "0"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "DISATTIVO"
+                                    Case "1"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "ATTIVO"
+                                    Case Else
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = value
 
-        Else
-            Timer1.Enabled = False
-            MsgBox("Device non trovato", MsgBoxStyle.Critical, "Errore di comunicazione")
-            impostazioni.Show()
-            Me.Hide()
-            GoTo fine
+                                End Select
+                            Case 16
+                                Select Case value
 
-        End If
+                                    Case "0"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "OFF"
+                                    Case "1"
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = "ON"
+                                    Case Else
+                                        DataGridViewX2.Rows(cicli2).Cells(2).Value = value
 
+                                End Select
+                            Case Else
+                                DataGridViewX2.Rows(cicli2).Cells(2).Value = value
+                        End Select
 
-        'tabella stato
+                        cicli2 = cicli2 + 1
 
-        Dim stringa As String = DataGridViewX2.Rows(17).Cells(2).Value.ToString + " %"
-        ' stringa is row 17 with " %" appended. ToString fails if that cell is still Nothing, for
-        ' example after a reply too short to reach row 17.
-        Label2.Text = stringa
-
-
-        ' impostazioni is hidden only after a successful read. Both failure paths show it instead.
-        impostazioni.Hide()
-
-        ' Once Label3 or Label5 holds an alarm text, this method leaves it there and does not
-        ' write the temperature. Nothing here sets it back.
-        If Label3.Text <> "AL2" And Label3.Text <> "AL1+AL2" Then
-            Label3.Text = DataGridViewX2.Rows(12).Cells(2).Value & " " & "°C"
-        End If
-
-        If Label5.Text <> "AL1" And Label5.Text <> "AL1+AL2" Then
-            Label5.Text = DataGridViewX2.Rows(11).Cells(2).Value & " " & "°C"
-        End If
-
-        Label4.Text = DataGridViewX2.Rows(16).Cells(2).Value
+                    End If
+                    cicli = cicli + 1
+                Next
 
 
 
+            Else
+                Timer1.Enabled = False
+                MsgBox("Device non trovato", MsgBoxStyle.Critical, "Errore di comunicazione")
+                impostazioni.Show()
+                Me.Hide()
+                GoTo fine
 
-        Label9.Text = "Ultimo Ciclo: " & DataGridViewX2.Rows(18).Cells(2).Value
-        Label8.Text = "Allarmi: " & DataGridViewX2.Rows(9).Cells(2).Value
-
-        stringa = DataGridViewX2.Rows(15).Cells(2).Value.ToString + " %"
-        Label7.Text = "Avanzamento ciclo: " & stringa
-
-        Label6.Text = "Temp. sonda ricircolo: " & DataGridViewX2.Rows(12).Cells(2).Value
+            End If
 
 
-        'non modifica pagina 1
-        If Parametri.Visible Then
+            'tabella stato
 
-            ' Column 2 is copied row by row, so StatoDgv needs at least as many rows as
-            ' DataGridViewX2.
-            For Each riga As DataGridViewRow In DataGridViewX2.Rows
-                Parametri.StatoDgv.Rows(riga.Index).Cells(2).Value = riga.Cells(2).Value
-            Next
+            Dim stringa As String = DataGridViewX2.Rows(17).Cells(2).Value.ToString + " %"
+            ' stringa is row 17 with " %" appended. ToString fails if that cell is still Nothing, for
+            ' example after a reply too short to reach row 17.
+            Label2.Text = stringa
 
-        End If
 
-' The port is closed on every path, including after a failed Open or a missing reply.
+            ' impostazioni is hidden only after a successful read. Both failure paths show it instead.
+            impostazioni.Hide()
+
+            ' Once Label3 or Label5 holds an alarm text, this method leaves it there and does not
+            ' write the temperature. Nothing here sets it back.
+            If Label3.Text <> "AL2" And Label3.Text <> "AL1+AL2" Then
+                Label3.Text = DataGridViewX2.Rows(12).Cells(2).Value & " " & "°C"
+            End If
+
+            If Label5.Text <> "AL1" And Label5.Text <> "AL1+AL2" Then
+                Label5.Text = DataGridViewX2.Rows(11).Cells(2).Value & " " & "°C"
+            End If
+
+            Label4.Text = DataGridViewX2.Rows(16).Cells(2).Value
+
+
+
+
+            Label9.Text = "Ultimo Ciclo: " & DataGridViewX2.Rows(18).Cells(2).Value
+            Label8.Text = "Allarmi: " & DataGridViewX2.Rows(9).Cells(2).Value
+
+            stringa = DataGridViewX2.Rows(15).Cells(2).Value.ToString + " %"
+            Label7.Text = "Avanzamento ciclo: " & stringa
+
+            Label6.Text = "Temp. sonda ricircolo: " & DataGridViewX2.Rows(12).Cells(2).Value
+
+
+            'non modifica pagina 1
+            If Parametri.Visible Then
+
+                ' Column 2 is copied row by row, so StatoDgv needs at least as many rows as
+                ' DataGridViewX2.
+                For Each riga As DataGridViewRow In DataGridViewX2.Rows
+                    Parametri.StatoDgv.Rows(riga.Index).Cells(2).Value = riga.Cells(2).Value
+                Next
+
+            End If
+
+        Finally
+            ' The port opened above is closed on every path, an exception included.
+            serialPort.Close()
+        End Try
 fine:
-        serialPort.Close()
 
     End Sub
 
@@ -401,98 +403,101 @@ fine:
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             GoTo fine
         End Try
+        Try
 
-        Dim slaveAddress As Byte = My.Settings.indirizzo
-        Dim functionCode As Byte = 3
-        Dim startAddress As UShort = 1000
-        ' 53 registers starting at 1000 give 27 kept words for rows 0 to 26. The reply is
-        ' 3 + 106 + 2 = 111 bytes, about 58 ms at 19200 baud.
-        Dim registerCount As UShort = 26 * 2 + 1
-
-
-        Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
-        Me.txtSendMsg.Text = DisplayValue(data)
-        serialPort.Write(data, 0, data.Length)
-
-        System.Threading.Thread.Sleep(100)
-
-        If (serialPort.BytesToRead > 5) Then
-
-            Dim buffer As Byte() = New Byte(serialPort.BytesToRead) {}
-            serialPort.Read(buffer, 0, buffer.Length)
-            Me.txtReceiMsg.Text = DisplayValue(buffer)
-
-            Dim dataBuffer As Byte() = New Byte(buffer.Length - 5) {}
-            Array.Copy(buffer, 3, dataBuffer, 0, dataBuffer.Length)
-
-            Dim results As UShort() = DataType.Word.ToArray(dataBuffer)
-
-            Me.txtResult.Text = String.Empty
+            Dim slaveAddress As Byte = My.Settings.indirizzo
+            Dim functionCode As Byte = 3
+            Dim startAddress As UShort = 1000
+            ' 53 registers starting at 1000 give 27 kept words for rows 0 to 26. The reply is
+            ' 3 + 106 + 2 = 111 bytes, about 58 ms at 19200 baud.
+            Dim registerCount As UShort = 26 * 2 + 1
 
 
-            Dim cicli As Integer = 0
-            Dim cicli2 As Integer = 0
-            Dim appoggio As String
+            Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
+            Me.txtSendMsg.Text = DisplayValue(data)
+            serialPort.Write(data, 0, data.Length)
 
-            For Each value As UShort In results
-                Me.txtResult.Text += String.Format("{0}/", value)
+            System.Threading.Thread.Sleep(100)
 
-                If cicli Mod 2 = 0 Then
+            If (serialPort.BytesToRead > 5) Then
 
-                    appoggio = String.Format("{0}" & vbCrLf, value)
-                    ' With row = cicli / 2, these offsets are rows 0, 6 and 8 to 21: the clock,
-                    ' the antilegionella time and the seven ON/OFF pairs. Each is shown as two
-                    ' 2-digit fields separated by a colon.
-                    If cicli = "0" Or cicli = "12" Or cicli = "16" Or cicli = "18" Or cicli = "20" Or cicli = "22" Or cicli = "24" Or cicli = "26" Or cicli = "28" Or cicli = "30" Or cicli = "32" Or cicli = "34" Or cicli = "36" Or cicli = "38" Or cicli = "40" Or cicli = "42" Then
-                        DataGridViewX1.Rows(cicli2).Cells(2).Value = Due_Campi(CInt(appoggio), ":")
+                Dim buffer As Byte() = New Byte(serialPort.BytesToRead) {}
+                serialPort.Read(buffer, 0, buffer.Length)
+                Me.txtReceiMsg.Text = DisplayValue(buffer)
 
-                    Else
-                        ' cicli 44 is row 22, stored in tenths, so 25 shows as 2.5.
-                        If cicli = "44" Then
-                            DataGridViewX1.Rows(cicli2).Cells(2).Value = CDbl(appoggio) / 10
+                Dim dataBuffer As Byte() = New Byte(buffer.Length - 5) {}
+                Array.Copy(buffer, 3, dataBuffer, 0, dataBuffer.Length)
+
+                Dim results As UShort() = DataType.Word.ToArray(dataBuffer)
+
+                Me.txtResult.Text = String.Empty
+
+
+                Dim cicli As Integer = 0
+                Dim cicli2 As Integer = 0
+                Dim appoggio As String
+
+                For Each value As UShort In results
+                    Me.txtResult.Text += String.Format("{0}/", value)
+
+                    If cicli Mod 2 = 0 Then
+
+                        appoggio = String.Format("{0}" & vbCrLf, value)
+                        ' With row = cicli / 2, these offsets are rows 0, 6 and 8 to 21: the clock,
+                        ' the antilegionella time and the seven ON/OFF pairs. Each is shown as two
+                        ' 2-digit fields separated by a colon.
+                        If cicli = "0" Or cicli = "12" Or cicli = "16" Or cicli = "18" Or cicli = "20" Or cicli = "22" Or cicli = "24" Or cicli = "26" Or cicli = "28" Or cicli = "30" Or cicli = "32" Or cicli = "34" Or cicli = "36" Or cicli = "38" Or cicli = "40" Or cicli = "42" Then
+                            DataGridViewX1.Rows(cicli2).Cells(2).Value = Due_Campi(CInt(appoggio), ":")
+
                         Else
-                            ' appoggio still ends with the vbCrLf from the format above, so these
-                            ' cells hold the number followed by a line break.
-                            DataGridViewX1.Rows(cicli2).Cells(2).Value = appoggio
+                            ' cicli 44 is row 22, stored in tenths, so 25 shows as 2.5.
+                            If cicli = "44" Then
+                                DataGridViewX1.Rows(cicli2).Cells(2).Value = CDbl(appoggio) / 10
+                            Else
+                                ' appoggio still ends with the vbCrLf from the format above, so these
+                                ' cells hold the number followed by a line break.
+                                DataGridViewX1.Rows(cicli2).Cells(2).Value = appoggio
+
+                            End If
 
                         End If
 
+
+
+                        cicli2 = cicli2 + 1
+
+
                     End If
 
+                    cicli = cicli + 1
+                Next
 
+            Else
+                Timer1.Enabled = False
+                MsgBox("Device not found", MsgBoxStyle.Critical, "Comication Error")
+                impostazioni.Show()
+                ' errore is set only here, when the device does not answer. A failed Open does not set
+                ' it.
+                errore = 1
 
-                    cicli2 = cicli2 + 1
+                Me.Hide()
+                GoTo fine
 
+            End If
 
-                End If
+            'modifiche non in primo piano pagina 1
 
-                cicli = cicli + 1
-            Next
+            If Parametri.Visible Then
 
-        Else
-            Timer1.Enabled = False
-            MsgBox("Device not found", MsgBoxStyle.Critical, "Comication Error")
-            impostazioni.Show()
-            ' errore is set only here, when the device does not answer. A failed Open does not set
-            ' it.
-            errore = 1
+                For Each riga As DataGridViewRow In DataGridViewX1.Rows
+                    Parametri.ParametriDgv.Rows(riga.Index).Cells(2).Value = riga.Cells(2).Value
+                Next
 
-            Me.Hide()
-            GoTo fine
-
-        End If
-
-        'modifiche non in primo piano pagina 1
-
-        If Parametri.Visible Then
-
-            For Each riga As DataGridViewRow In DataGridViewX1.Rows
-                Parametri.ParametriDgv.Rows(riga.Index).Cells(2).Value = riga.Cells(2).Value
-            Next
-
-        End If
+            End If
+        Finally
+            serialPort.Close()
+        End Try
 fine:
-        serialPort.Close()
 
     End Sub
 
@@ -507,69 +512,72 @@ fine:
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             GoTo fine
         End Try
+        Try
 
-        Dim slaveAddress As Byte = My.Settings.indirizzo
-        Dim functionCode As Byte = 3
-        Dim startAddress As UShort = 2000
-        ' 15 registers starting at 2000 give 8 kept words, one for each factory row 0 to 7.
-        Dim registerCount As UShort = 7 * 2 + 1
-
-
-        Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
-        Me.txtSendMsg.Text = DisplayValue(data)
-        serialPort.Write(data, 0, data.Length)
-
-        System.Threading.Thread.Sleep(100)
-
-        ' With no reply there is no message and Timer1 keeps running. The grid keeps its previous
-        ' values, and those are still copied to Parametri below.
-        If (serialPort.BytesToRead > 5) Then
-            Dim buffer As Byte() = New Byte(serialPort.BytesToRead) {}
-            serialPort.Read(buffer, 0, buffer.Length)
-            Me.txtReceiMsg.Text = DisplayValue(buffer)
-
-            Dim dataBuffer As Byte() = New Byte(buffer.Length - 5) {}
-            Array.Copy(buffer, 3, dataBuffer, 0, dataBuffer.Length)
-
-            Dim results As UShort() = DataType.Word.ToArray(dataBuffer)
-
-            Me.txtResult.Text = String.Empty
-
-            Dim cicli As Integer = 0
-            Dim cicli2 As Integer = 0
-            Dim appoggio As String
+            Dim slaveAddress As Byte = My.Settings.indirizzo
+            Dim functionCode As Byte = 3
+            Dim startAddress As UShort = 2000
+            ' 15 registers starting at 2000 give 8 kept words, one for each factory row 0 to 7.
+            Dim registerCount As UShort = 7 * 2 + 1
 
 
-            For Each value As UShort In results
-                Me.txtResult.Text += String.Format("{0}/", value)
+            Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
+            Me.txtSendMsg.Text = DisplayValue(data)
+            serialPort.Write(data, 0, data.Length)
 
-                If cicli Mod 2 = 0 Then
+            System.Threading.Thread.Sleep(100)
 
-                    appoggio = String.Format("{0}" & vbCrLf, value)
-                    ' Factory values are in hundredths, so 150 shows as 1.5.
-                    DataGridViewX3.Rows(cicli2).Cells(2).Value = CDbl(appoggio) / 100
+            ' With no reply there is no message and Timer1 keeps running. The grid keeps its previous
+            ' values, and those are still copied to Parametri below.
+            If (serialPort.BytesToRead > 5) Then
+                Dim buffer As Byte() = New Byte(serialPort.BytesToRead) {}
+                serialPort.Read(buffer, 0, buffer.Length)
+                Me.txtReceiMsg.Text = DisplayValue(buffer)
+
+                Dim dataBuffer As Byte() = New Byte(buffer.Length - 5) {}
+                Array.Copy(buffer, 3, dataBuffer, 0, dataBuffer.Length)
+
+                Dim results As UShort() = DataType.Word.ToArray(dataBuffer)
+
+                Me.txtResult.Text = String.Empty
+
+                Dim cicli As Integer = 0
+                Dim cicli2 As Integer = 0
+                Dim appoggio As String
 
 
-                    cicli2 = cicli2 + 1
+                For Each value As UShort In results
+                    Me.txtResult.Text += String.Format("{0}/", value)
 
-                End If
-                cicli = cicli + 1
+                    If cicli Mod 2 = 0 Then
 
-            Next
+                        appoggio = String.Format("{0}" & vbCrLf, value)
+                        ' Factory values are in hundredths, so 150 shows as 1.5.
+                        DataGridViewX3.Rows(cicli2).Cells(2).Value = CDbl(appoggio) / 100
 
-        End If
 
-        'modifche non in primo piano pagina 1
-        If Parametri.Visible Then
+                        cicli2 = cicli2 + 1
 
-            For Each riga As DataGridViewRow In DataGridViewX3.Rows
-                Parametri.FabbricaDgv.Rows(riga.Index).Cells(2).Value = riga.Cells(2).Value
-            Next
+                    End If
+                    cicli = cicli + 1
 
-        End If
+                Next
 
+            End If
+
+            'modifche non in primo piano pagina 1
+            If Parametri.Visible Then
+
+                For Each riga As DataGridViewRow In DataGridViewX3.Rows
+                    Parametri.FabbricaDgv.Rows(riga.Index).Cells(2).Value = riga.Cells(2).Value
+                Next
+
+            End If
+
+        Finally
+            serialPort.Close()
+        End Try
 fine:
-        serialPort.Close()
 
     End Sub
 

@@ -67,9 +67,10 @@ Public Class ModbusTest
         leggi(0, 2)
         Assert.Equal("POWER ON", f.Label1.Text)
         Assert.Equal("Allarmi: ALot", f.Label8.Text)
-        ' Mode 8 writes nothing: the previous mode stays.
+        ' Mode 8 shows as mode 9 does.
         leggi(8, 33)
-        Assert.Equal("POWER ON", f.Label1.Text)
+        Assert.Equal("PROG. PID", f.Label1.Text)
+        Assert.Equal("PROG. PID", f.DataGridViewX2.Rows(10).Cells(2).Value)
         Assert.Equal("Al1", f.DataGridViewX2.Rows(9).Cells(2).Value)
         leggi(99, 7)
         Assert.Equal("ERROR", f.Label1.Text)
@@ -85,6 +86,13 @@ Public Class ModbusTest
         Assert.Equal("AL1", f.Label5.Text)
         Assert.Equal("AL1+AL2", f.Label3.Text)
         Assert.Equal("Allarmi: NESSUNO", f.Label8.Text)
+
+        ' An exception after Open, here from an address that is not a number, still closes the port.
+        Global.CyveVex.My.MySettings.Default.indirizzo = "x"
+        Assert.Throws(Of TargetInvocationException)(Sub() Esegui(f, "Carica_Tab_Stato"))
+        Global.CyveVex.My.MySettings.Default.indirizzo = "5"
+        Dim porta = GetType(Form1).GetField("serialPort", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        Assert.False(CType(porta, IO.Ports.SerialPort).IsOpen)
     End Sub
 
     <Fact>
