@@ -173,7 +173,7 @@ Partial Public Class Form1
             Dim registerCount As UShort = 17 * 2 + 3
 
 
-            Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
+            Dim data As Byte() = ReadHoldingRegisters(slaveAddress, functionCode, startAddress, registerCount)
             Me.txtSendMsg.Text = DisplayValue(data)
             serialPort.Write(data, 0, data.Length)
 
@@ -413,7 +413,7 @@ fine:
             Dim registerCount As UShort = 26 * 2 + 1
 
 
-            Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
+            Dim data As Byte() = ReadHoldingRegisters(slaveAddress, functionCode, startAddress, registerCount)
             Me.txtSendMsg.Text = DisplayValue(data)
             serialPort.Write(data, 0, data.Length)
 
@@ -521,7 +521,7 @@ fine:
             Dim registerCount As UShort = 7 * 2 + 1
 
 
-            Dim data As Byte() = ReadHolingRegisters(slaveAddress, functionCode, startAddress, registerCount)
+            Dim data As Byte() = ReadHoldingRegisters(slaveAddress, functionCode, startAddress, registerCount)
             Me.txtSendMsg.Text = DisplayValue(data)
             serialPort.Write(data, 0, data.Length)
 
@@ -625,7 +625,7 @@ fine:
     ''' The Modbus RTU request: slave, function, start and count high byte first, then the CRC-16
     ''' (polynomial A001, initial FFFF) low byte first.
     ''' </summary>
-    Public Shared Function ReadHolingRegisters(ByVal slaveAddress As Byte, ByVal functionCode As Byte, ByVal startAddress As UShort, ByVal registerCount As UShort) As Byte()
+    Public Shared Function ReadHoldingRegisters(ByVal slaveAddress As Byte, ByVal functionCode As Byte, ByVal startAddress As UShort, ByVal registerCount As UShort) As Byte()
         Dim frame As Byte() = {slaveAddress, functionCode, CByte(startAddress >> 8), CByte(startAddress And &HFF), CByte(registerCount >> 8), CByte(registerCount And &HFF), 0, 0}
         Dim crc As Integer = &HFFFF
         For i = 0 To 5

@@ -26,7 +26,7 @@ Public Class Trend
         For j = 0 To 51
             ' 17 registers (8 * 2 + 1): the 9 even words are the slot's fields and the CRC word of
             ' the reply falls on odd index 17, which is not kept.
-            Dim richiesta As Byte() = Form1.ReadHolingRegisters(My.Settings.indirizzo, 3, 4000 + 20 * j, 8 * 2 + 1)
+            Dim richiesta As Byte() = Form1.ReadHoldingRegisters(My.Settings.indirizzo, 3, 4000 + 20 * j, 8 * 2 + 1)
             serialPort.Write(richiesta, 0, richiesta.Length)
             ' The reply is 3 + 34 + 2 = 39 bytes, about 20 ms at 19200 baud.
             System.Threading.Thread.Sleep(100)

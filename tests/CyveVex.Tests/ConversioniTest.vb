@@ -6,9 +6,9 @@ Public Class ConversioniTest
     <Fact>
     Public Sub Richiesta_HaIlCrcModbusInCoda()
         ' Read 10 registers from 0 on slave 1: the CRC of this well-known request is C5 CD.
-        Dim frame = Form1.ReadHolingRegisters(1, 3, 0, 10)
+        Dim frame = Form1.ReadHoldingRegisters(1, 3, 0, 10)
         Assert.Equal("01 03 00 00 00 0A C5 CD", Form1.DisplayValue(frame))
-        Assert.Equal("05 03 07 D0 00 0F 04 C7", Form1.DisplayValue(Form1.ReadHolingRegisters(5, 3, 2000, 15)))
+        Assert.Equal("05 03 07 D0 00 0F 04 C7", Form1.DisplayValue(Form1.ReadHoldingRegisters(5, 3, 2000, 15)))
     End Sub
 
     <Fact>
