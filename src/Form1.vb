@@ -202,7 +202,6 @@ Partial Public Class Form1
 
                 Dim cicli As Integer = 0
                 Dim cicli2 As Integer = 0
-                Dim appoggio As String
 
                 For Each value As UShort In results
                     Me.txtResult.Text += String.Format("{0}/", value)
@@ -210,8 +209,6 @@ Partial Public Class Form1
                     ' Only every second word is used. Odd-indexed words are skipped and cicli2 counts
                     ' the kept ones, so row n shows the word at offset 2n.
                     If cicli Mod 2 = 0 Then
-
-                        appoggio = String.Format("{0}" & vbCrLf, value)
 
                         Select Case cicli2
 
@@ -447,12 +444,12 @@ fine:
                         ' the antilegionella time and the seven ON/OFF pairs. Each is shown as two
                         ' 2-digit fields separated by a colon.
                         If cicli = "0" Or cicli = "12" Or cicli = "16" Or cicli = "18" Or cicli = "20" Or cicli = "22" Or cicli = "24" Or cicli = "26" Or cicli = "28" Or cicli = "30" Or cicli = "32" Or cicli = "34" Or cicli = "36" Or cicli = "38" Or cicli = "40" Or cicli = "42" Then
-                            DataGridViewX1.Rows(cicli2).Cells(2).Value = Due_Campi(CInt(appoggio), ":")
+                            DataGridViewX1.Rows(cicli2).Cells(2).Value = Due_Campi(value, ":")
 
                         Else
                             ' cicli 44 is row 22, stored in tenths, so 25 shows as 2.5.
                             If cicli = "44" Then
-                                DataGridViewX1.Rows(cicli2).Cells(2).Value = CDbl(appoggio) / 10
+                                DataGridViewX1.Rows(cicli2).Cells(2).Value = value / 10
                             Else
                                 ' appoggio still ends with the vbCrLf from the format above, so these
                                 ' cells hold the number followed by a line break.
@@ -543,7 +540,6 @@ fine:
 
                 Dim cicli As Integer = 0
                 Dim cicli2 As Integer = 0
-                Dim appoggio As String
 
 
                 For Each value As UShort In results
@@ -551,9 +547,8 @@ fine:
 
                     If cicli Mod 2 = 0 Then
 
-                        appoggio = String.Format("{0}" & vbCrLf, value)
                         ' Factory values are in hundredths, so 150 shows as 1.5.
-                        DataGridViewX3.Rows(cicli2).Cells(2).Value = CDbl(appoggio) / 100
+                        DataGridViewX3.Rows(cicli2).Cells(2).Value = value / 100
 
 
                         cicli2 = cicli2 + 1
