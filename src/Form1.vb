@@ -213,35 +213,35 @@ Partial Public Class Form1
                         Select Case cicli2
 
                             Case 10
-                                ' Row 10 is the operating mode and is mirrored in Label1. The string
-                                ' cases are compared as numbers. Any value not listed shows ERROR.
+                                ' Row 10 is the operating mode and is mirrored in Label1. Any value
+                                ' not listed shows ERROR.
                                 Select Case value
 
-                                    Case "0"
+                                    Case 0
                                         Label1.Text = "POWER ON"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "POWER ON"
-                                    Case "2"
+                                    Case 2
                                         Label1.Text = "OFF"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "OFF"
-                                    Case "3"
+                                    Case 3
                                         Label1.Text = "REGOLAZIONE"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "REGOLAZIONE"
-                                    Case "4"
+                                    Case 4
                                         Label1.Text = "ANTILEGIONELLA"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "ANTILEGIONELLA"
-                                    Case "5"
+                                    Case 5
                                         Label1.Text = "MANUALE"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "MANUALE"
-                                    Case "6"
+                                    Case 6
                                         Label1.Text = "PROG. UTENTE"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. UTENTE"
-                                    Case "7"
+                                    Case 7
                                         Label1.Text = "PROG. TECNICO"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. TECNICO"
-                                    Case "8", "9"
+                                    Case 8, 9
                                         Label1.Text = "PROG. PID"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. PID"
-                                    Case "10"
+                                    Case 10
                                         Label1.Text = "PROG. RESET"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "PROG. RESET"
                                     Case Else
@@ -258,28 +258,28 @@ Partial Public Class Form1
                                 ' raw number.
                                 Select Case value
 
-                                    Case "1"
+                                    Case 1
                                         Label5.Text = "AL1"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL1"
-                                    Case "2"
+                                    Case 2
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALot"
-                                    Case "4"
+                                    Case 4
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALbt"
-                                    Case "8"
+                                    Case 8
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "ALd"
-                                    Case "64"
+                                    Case 64
                                         Label3.Text = "AL2"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL2"
-                                    Case "65"
+                                    Case 65
                                         Label3.Text = "AL1+AL2"
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL1+AL2"
-                                    Case "96"
+                                    Case 96
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "AL2"
-                                    Case "0"
+                                    Case 0
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "NESSUNO"
-                                    Case "32"
+                                    Case 32
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "Al2"
-                                    Case "33"
+                                    Case 33
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "Al1"
                                     Case Else
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = value
@@ -293,9 +293,9 @@ Partial Public Class Form1
                             ' Rows 14 and 16 are 0/1 flags. Any other value shows raw.
                             Case 14
                                 Select Case value
-                                    Case "0"
+                                    Case 0
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "DISATTIVO"
-                                    Case "1"
+                                    Case 1
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "ATTIVO"
                                     Case Else
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = value
@@ -304,9 +304,9 @@ Partial Public Class Form1
                             Case 16
                                 Select Case value
 
-                                    Case "0"
+                                    Case 0
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "OFF"
-                                    Case "1"
+                                    Case 1
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = "ON"
                                     Case Else
                                         DataGridViewX2.Rows(cicli2).Cells(2).Value = value
@@ -443,12 +443,12 @@ fine:
                         ' With row = cicli / 2, these offsets are rows 0, 6 and 8 to 21: the clock,
                         ' the antilegionella time and the seven ON/OFF pairs. Each is shown as two
                         ' 2-digit fields separated by a colon.
-                        If cicli = "0" Or cicli = "12" Or cicli = "16" Or cicli = "18" Or cicli = "20" Or cicli = "22" Or cicli = "24" Or cicli = "26" Or cicli = "28" Or cicli = "30" Or cicli = "32" Or cicli = "34" Or cicli = "36" Or cicli = "38" Or cicli = "40" Or cicli = "42" Then
+                        If cicli = 0 Or cicli = 12 Or cicli = 16 Or cicli = 18 Or cicli = 20 Or cicli = 22 Or cicli = 24 Or cicli = 26 Or cicli = 28 Or cicli = 30 Or cicli = 32 Or cicli = 34 Or cicli = 36 Or cicli = 38 Or cicli = 40 Or cicli = 42 Then
                             DataGridViewX1.Rows(cicli2).Cells(2).Value = Due_Campi(value, ":")
 
                         Else
                             ' cicli 44 is row 22, stored in tenths, so 25 shows as 2.5.
-                            If cicli = "44" Then
+                            If cicli = 44 Then
                                 DataGridViewX1.Rows(cicli2).Cells(2).Value = value / 10
                             Else
                                 ' appoggio still ends with the vbCrLf from the format above, so these
