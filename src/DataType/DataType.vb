@@ -5,15 +5,15 @@ Namespace DataType
 Public Enum DataType
     Bit
     [Byte]
-    [Int]
-    [DInt]
-    [Word]
-    [DWord]
-    [Real1]
-    [Real2]
-    [DReal1]
-    [DReal2]
-    [Long1]
-    [Long2]
+    Int
+    DInt
+    Word
+    DWord
+    Real1
+    Real2
+    DReal1
+    DReal2
+    Long1
+    Long2
 End Enum
 End Namespace
