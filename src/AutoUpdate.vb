@@ -7,9 +7,9 @@ Public Class AutoUpdate
     Public Function AutoUpdateStart(ByRef CommandLine As String) As Boolean
         Dim UpdateMarker As String = "&**#@!"
         Dim VersionFile As String = "versione.txt"
-        Dim LoadAdress As String = System.Reflection.Assembly.GetEntryAssembly.GetName.Name
-        Dim RealVersionFile As String = My.Settings.server_aggiornamenti
-        Dim FileAutoupdateUrl As String = RealVersionFile & LoadAdress & "/"
+        Dim ProgramName As String = System.Reflection.Assembly.GetEntryAssembly.GetName.Name
+        Dim ServerUrl As String = My.Settings.server_aggiornamenti
+        Dim FileAutoupdateUrl As String = ServerUrl & ProgramName & "/"
         CommandLine = Replace(Command(), UpdateMarker, "")
         If InStr(Command(), UpdateMarker) > 0 Then
             Try
@@ -27,9 +27,9 @@ Public Class AutoUpdate
                     VersionText = reader.ReadToEnd
                 End Using
                 If VersionText <> "" Then
-                    Dim nf As [String]() = Split(VersionText, "|")
+                    Dim VersionFields As String() = Split(VersionText, "|")
                     Dim RemoteVersion As Version = Nothing
-                    If Version.TryParse(Trim(nf(0)), RemoteVersion) AndAlso RemoteVersion > New Version(Application.ProductVersion) Then
+                    If Version.TryParse(Trim(VersionFields(0)), RemoteVersion) AndAlso RemoteVersion > New Version(Application.ProductVersion) Then
                         Dim secondCommand = Application.ExecutablePath & "|" & FileAutoupdateUrl & "|" & "CyveVex.exe" & "|" & Command()
                         request.DownloadFile(FileAutoupdateUrl & "AutoUpdate.exe", Application.StartupPath & "\AutoUpdate.exe")
                         Thread.Sleep(2000)
