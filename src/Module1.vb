@@ -80,15 +80,15 @@ Module Module1
     ''' right. One-digit results get a leading zero, so 8 and 5 give "08:05".
     ''' </summary>
     Public Function Due_Campi(ByVal valore As Integer, ByVal separatore As String) As String
-        Dim appoggio1 As String = bitizzo(valore)
-        Dim appoggio2 As String = BinToInt(Microsoft.VisualBasic.Right(appoggio1, 8))
-        If Len(appoggio2) = 1 Then
-            appoggio2 = "0" & appoggio2
+        Dim bits As String = bitizzo(valore)
+        Dim campoBasso As String = BinToInt(Microsoft.VisualBasic.Right(bits, 8))
+        If Len(campoBasso) = 1 Then
+            campoBasso = "0" & campoBasso
         End If
-        Dim appoggio3 As String = BinToInt(Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Right(appoggio1, 17), 8))
-        If Len(appoggio3) = 1 Then
-            appoggio3 = "0" & appoggio3
+        Dim campoAlto As String = BinToInt(Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Right(bits, 17), 8))
+        If Len(campoAlto) = 1 Then
+            campoAlto = "0" & campoAlto
         End If
-        Return appoggio3 & separatore & appoggio2
+        Return campoAlto & separatore & campoBasso
     End Function
 End Module
