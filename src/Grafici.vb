@@ -11,18 +11,16 @@ Public Class Grafici
     ' Azione al click dell'icona "GRAFICO"
     Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click
 
-        Dim dur As New DataVisualization.Charting.Series
-        Dim mxt As New DataVisualization.Charting.Series
-        Dim mnt As New DataVisualization.Charting.Series
-        Dim medt As New DataVisualization.Charting.Series
+        Dim dur As DataVisualization.Charting.Series
+        Dim mxt As DataVisualization.Charting.Series
+        Dim mnt As DataVisualization.Charting.Series
+        Dim medt As DataVisualization.Charting.Series
 
         ' Numero trend del grafico
         If SOVRASCRITTO = 1 Then
             ' When SOVRASCRITTO is 1, all 52 trend slots are read; otherwise the count already set
             ' in numtrend is kept.
             numtrend = 52
-        Else
-            numtrend = numtrend
         End If
 
 
